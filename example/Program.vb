@@ -1,0 +1,17 @@
+''' <summary>
+''' The start: does the host's part and no more. It creates the menu and application objects, the article
+''' entity with its store, and the article form, then runs the form (company from the SYTAVAN_DITTA setting).
+''' </summary>
+Public Module Program
+
+    Public Sub Main()
+        Application.EnableVisualStyles()
+        Dim oMenu As New CLE__MENU(New CLE__APP)
+        Dim oCleArti As New ArticleWineEditor
+        oCleArti.Init(oMenu, New WineArticleStore)
+        Dim frm As New FROMGARTI
+        frm.Init(oMenu, oCleArti, If(Environment.GetEnvironmentVariable("SYTAVAN_DITTA"), "DEMO"))
+        Application.Run(frm)
+    End Sub
+
+End Module
