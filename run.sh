@@ -1,0 +1,29 @@
+#!/bin/bash
+# The README's two commands: "./run.sh test" builds and runs the tests, "./run.sh start" starts the program.
+# Both start a private PostgreSQL on this machine where none answers, load db/schema.sql into a fresh
+# database and point the SYTAVAN_DB setting at it.
+set -e
+cd "$(dirname "$0")"
+PORT=${SYTAVAN_PGPORT:-55432}
+BIN=/usr/lib/postgresql/15/bin
+DATA=$PWD/.pgdata
+as_pg() { if [ "$(id -u)" = 0 ]; then su postgres -c "$1"; else sh -c "$1"; fi; }
+
+if ! pg_isready -q -h 127.0.0.1 -p "$PORT"; then
+  if [ ! -f "$DATA/PG_VERSION" ]; then
+    mkdir -p "$DATA"; [ "$(id -u)" = 0 ] && chown postgres "$DATA"
+    as_pg "$BIN/initdb -D '$DATA' -A trust -U postgres" >/dev/null
+  fi
+  as_pg "$BIN/pg_ctl -D '$DATA' -o '-p $PORT -c listen_addresses=127.0.0.1 -k $DATA' -l '$DATA/log' -w start" >/dev/null
+fi
+PSQL="psql -q -h 127.0.0.1 -p $PORT -U postgres -v ON_ERROR_STOP=1"
+$PSQL -c "DROP DATABASE IF EXISTS sytavan" -c "CREATE DATABASE sytavan" >/dev/null
+$PSQL -d sytavan -f db/schema.sql >/dev/null
+export SYTAVAN_DB="Host=127.0.0.1;Port=$PORT;Username=postgres;Database=sytavan"
+export MONO_IOMAP=all
+
+case "$1" in
+  test) dotnet build tests -v q -nologo && xvfb-run -a dotnet test tests --no-build ;;
+  start) dotnet build example -v q -nologo && mono example/bin/Debug/net48/Example.exe ;;
+  *) echo "usage: $0 test|start"; exit 2 ;;
+esac
