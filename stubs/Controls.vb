@@ -109,7 +109,6 @@ Namespace SytaVan
         Public ReadOnly Property SOLNONEXText As New SOLNONEXCheckText
         Public Property SOLNONEXValoreChecked As String = "S"
         Public Property SOLNONEXValoreUnchecked As String = "N"
-        Public Event SOLNONEXValueChanged As EventHandler
 
         Public Sub SOLNONEXSetParam(ByVal Menu As CLE__MENU, ByVal strCaption As String, ByVal strChecked As String, ByVal strUnchecked As String)
             Text = strCaption
@@ -127,8 +126,8 @@ Namespace SytaVan
         End Property
 
         Protected Overrides Sub OnCheckedChanged(ByVal e As EventArgs)
+            If TypeOf FindForm() Is FRM__CHIL Then CType(FindForm(), FRM__CHIL).ScriviValore(Me)
             MyBase.OnCheckedChanged(e)
-            RaiseEvent SOLNONEXValueChanged(Me, e)
         End Sub
     End Class
 
@@ -140,6 +139,11 @@ Namespace SytaVan
 
         Public Sub SOLNONEXSetParam(ByVal strCaption As String)
             SOLNONEXCaption = strCaption
+        End Sub
+
+        Protected Overrides Sub OnSelectedValueChanged(ByVal e As EventArgs)
+            MyBase.OnSelectedValueChanged(e)
+            If TypeOf FindForm() Is FRM__CHIL Then CType(FindForm(), FRM__CHIL).ScriviValore(Me)
         End Sub
     End Class
 

@@ -85,12 +85,23 @@ Namespace SytaVan
 
         ''' <summary>
         ''' Binds every control inside ctlContenitore whose SOLNONEXDbField names a column of the table of dc
-        ''' ("TABLE.column"): text in its format, check boxes by their S/N value, combos by code. A value reaches
-        ''' the row when the field is left; then every field of dc is read again, so a refused value shows again.
+        ''' ("TABLE.column"): text in its format, check boxes by their S/N value, combos by code. A text reaches
+        ''' the row when the field is left, a check box or combo when it changes; after each change of the row
+        ''' every field of dc is read again, so a refused value shows again and the descriptions follow.
         ''' </summary>
         Public Sub SOLNONEXFormAddDataBinding(ByVal dc As BindingSource, ByVal ctlContenitore As Control)
             Dim dtt As DataTable = TryCast(dc.DataSource, DataTable)
             If dtt Is Nothing Then Exit Sub
+            dcLegato = dc
+            RemoveHandler dtt.ColumnChanged, AddressOf RileggiCampi
+            AddHandler dtt.ColumnChanged, AddressOf RileggiCampi
+            LegaControlli(dtt, ctlContenitore)
+        End Sub
+
+        Private dcLegato As BindingSource
+        Private bRilettura As Boolean
+
+        Private Sub LegaControlli(ByVal dtt As DataTable, ByVal ctlContenitore As Control)
             For Each ctl As Control In ctlContenitore.Controls
                 Dim strCampo As String = "", strProp As String = "Text", strFormato As String = ""
                 Dim modo As DataSourceUpdateMode = DataSourceUpdateMode.OnValidation
@@ -103,35 +114,48 @@ Namespace SytaVan
                 ElseIf TypeOf ctl Is SOLNONEXCheckBox Then
                     strCampo = CType(ctl, SOLNONEXCheckBox).SOLNONEXText.SOLNONEXDbField
                     strProp = "SOLNONEXValue"
-                    modo = DataSourceUpdateMode.OnPropertyChanged
                 ElseIf TypeOf ctl Is SOLNONEXComboBox Then
                     strCampo = CType(ctl, SOLNONEXComboBox).SOLNONEXDbField
                     strProp = "SelectedValue"
-                    modo = DataSourceUpdateMode.OnPropertyChanged
                 End If
                 If strCampo.ToUpper.StartsWith(dtt.TableName.ToUpper & ".") AndAlso dtt.Columns.Contains(strCampo.Substring(dtt.TableName.Length + 1)) Then
                     ctl.DataBindings.Clear()
-                    Dim b As New Binding(strProp, dc, dtt.Columns(strCampo.Substring(dtt.TableName.Length + 1)).ColumnName, True, modo, "", strFormato)
+                    Dim b As New Binding(strProp, dcLegato, dtt.Columns(strCampo.Substring(dtt.TableName.Length + 1)).ColumnName, True, modo, "", strFormato)
                     If TypeOf ctl Is SOLNONEXTextBoxNum Then AddHandler b.Parse, AddressOf ControllaLimiti
-                    AddHandler b.BindingComplete, AddressOf RileggiCampi
                     ctl.DataBindings.Add(b)
                 End If
-                SOLNONEXFormAddDataBinding(dc, ctl)
+                LegaControlli(dtt, ctl)
             Next
         End Sub
 
-        ''' <summary>A number outside the field's bounds is refused.</summary>
+        ''' <summary>A check box or combo writes its value to the row as soon as it changes.</summary>
+        Friend Sub ScriviValore(ByVal ctl As Control)
+            If bRilettura Then Exit Sub
+            For Each b As Binding In ctl.DataBindings
+                b.WriteValue()
+            Next
+        End Sub
+
+        ''' <summary>A number outside the field's bounds is refused: the row keeps its value.</summary>
         Private Sub ControllaLimiti(ByVal sender As Object, ByVal e As ConvertEventArgs)
-            Dim ed As SOLNONEXTextBoxNum = CType(CType(sender, Binding).Control, SOLNONEXTextBoxNum)
+            Dim b As Binding = CType(sender, Binding)
+            Dim ed As SOLNONEXTextBoxNum = CType(b.Control, SOLNONEXTextBoxNum)
             Dim d As Decimal = NTSCDec(e.Value)
-            If ed.SOLNONEXMassimo > ed.SOLNONEXMinimo AndAlso (d < ed.SOLNONEXMinimo OrElse d > ed.SOLNONEXMassimo) Then Throw New SOLNONEXException(ed.SOLNONEXCaption & ": valore fuori dai limiti")
+            If ed.SOLNONEXMassimo > ed.SOLNONEXMinimo AndAlso (d < ed.SOLNONEXMinimo OrElse d > ed.SOLNONEXMassimo) Then
+                e.Value = CType(b.BindingManagerBase.Current, DataRowView)(b.BindingMemberInfo.BindingField)
+            End If
         End Sub
 
-        Private Sub RileggiCampi(ByVal sender As Object, ByVal e As BindingCompleteEventArgs)
-            If e.BindingCompleteContext <> BindingCompleteContext.DataSourceUpdate Then Exit Sub
-            For Each b As Binding In e.Binding.BindingManagerBase.Bindings
-                b.ReadValue()
-            Next
+        Private Sub RileggiCampi(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
+            If bRilettura OrElse dcLegato Is Nothing OrElse dcLegato.Current Is Nothing Then Exit Sub
+            bRilettura = True
+            Try
+                For Each b As Binding In BindingContext(dcLegato).Bindings
+                    b.ReadValue()
+                Next
+            Finally
+                bRilettura = False
+            End Try
         End Sub
     End Class
 
