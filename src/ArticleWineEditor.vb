@@ -1531,14 +1531,14 @@ Public Class ArticleWineEditor
     End Function
 
     ''' <summary>
-    ''' Undoes the changes of the nRow-th row that matches strFilter in dsVar1Shared, and clears
+    ''' Undoes the changes of the nRow-th row that matches strFilter in dsShared, and clears
     ''' only this table's change flag. An out-of-range row or an invalid filter ends in the empty
     ''' catch, and the function returns False.
     ''' </summary>
     Public Overridable Function PDB_PraticheEnologicheRipristina(ByVal nRow As Integer, ByVal strFilter As String) As Boolean
 
         Try
-            Me.dsVar1Shared.Tables("TABHHPREN").Select(strFilter)(nRow).RejectChanges()
+            Me.dsShared.Tables("TABHHPREN").Select(strFilter)(nRow).RejectChanges()
             Me.bPraticheEnologicheHasChanges_P = False
             Return True
 
@@ -1553,7 +1553,7 @@ Public Class ArticleWineEditor
     Public Overridable Function PDB_MenzioniTradizionaliRipristina(ByVal nRow As Integer, ByVal strFilter As String) As Boolean
 
         Try
-            Me.dsVar1Shared.Tables("TABHHMETR").Select(strFilter)(nRow).RejectChanges()
+            Me.dsShared.Tables("TABHHMETR").Select(strFilter)(nRow).RejectChanges()
             Me.bMenzioniTradizionaliHasChanges_P = False
             Return True
 
@@ -1568,7 +1568,7 @@ Public Class ArticleWineEditor
     Public Overridable Function PDB_VarietaRipristina(ByVal nRow As Integer, ByVal strFilter As String) As Boolean
 
         Try
-            Me.dsVar1Shared.Tables("TABHHVARI").Select(strFilter)(nRow).RejectChanges()
+            Me.dsShared.Tables("TABHHVARI").Select(strFilter)(nRow).RejectChanges()
             Me.bVarietaHasChanges_P = False
             Return True
 
@@ -1583,7 +1583,7 @@ Public Class ArticleWineEditor
     Public Overridable Function PDB_PaesiProvenienzaRipristina(ByVal nRow As Integer, ByVal strFilter As String) As Boolean
 
         Try
-            Me.dsVar1Shared.Tables("TABHHPAPR").Select(strFilter)(nRow).RejectChanges()
+            Me.dsShared.Tables("TABHHPAPR").Select(strFilter)(nRow).RejectChanges()
             Me.bPaesiProvenienzaHasChanges_P = False
             Return True
 

@@ -235,9 +235,11 @@ Namespace SytaVan
 
         ''' <summary>Adds an empty row to the bound list and makes it current.</summary>
         Public Sub SOLNONEXNuovo(ByVal strFocusColumn As String)
-            If Lista Is Nothing OrElse Lista.DataSource Is Nothing Then Exit Sub
-            Lista.AddNew()
+            Dim dtt As DataTable = If(Lista Is Nothing, Nothing, TryCast(Lista.DataSource, DataTable))
+            If dtt Is Nothing Then Exit Sub
             Lista.EndEdit()
+            dtt.Rows.Add(dtt.NewRow())
+            Lista.Position = Lista.Count - 1
             If strFocusColumn <> "" Then FocusedColumn = Columns(strFocusColumn)
         End Sub
 

@@ -249,8 +249,11 @@ Namespace DevExpress.XtraGrid
         Private _mainView As Views.Base.BaseView
         Public ReadOnly Property ViewCollection As New List(Of Views.Base.BaseView)
 
+        ''' <summary>Rows are added and deleted by the toolbar, not by the grid itself.</summary>
         Public Sub New()
             AutoGenerateColumns = False
+            AllowUserToAddRows = False
+            AllowUserToDeleteRows = False
         End Sub
 
         Public Property MainView As Views.Base.BaseView
