@@ -1498,6 +1498,7 @@ Public Class ArticleWineEditor
             If bRet AndAlso strIDTelematico > "" Then
                 'calcolo chiave telematica
                 Dim strChiave As String = PDB_CalcolaChiaveArticolo()
+                dtrArtiRow("ar_hhchiavetelematico") = strChiave
                 Dim strCodartIDDiverso As String = ""
                 Dim strCodartChiaveDiversa As String = ""
 

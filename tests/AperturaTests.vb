@@ -12,13 +12,9 @@ Public Class AperturaTests
         If frm IsNot Nothing Then frm.Dispose()
     End Sub
 
-    ''' <summary>The form shown (not activated: the licence check is not passed) with the article open.</summary>
     Private Function Apri(ByVal strCodart As String) As SOLNONEX15ARTI
         If frm IsNot Nothing Then frm.Dispose()
-        frm = NuovoForm()
-        frm.Show()
-        Assert.True(frm.ApriArticolo(strCodart))
-        frm.tsArti.SelectedTab = frm.SolnonexTabPage15Gradi
+        frm = FormArticolo(strCodart)
         Return frm.ce15Arti
     End Function
 

@@ -65,10 +65,12 @@ Public Module Banco
         Return frm
     End Function
 
-    ''' <summary>The form with an article open.</summary>
+    ''' <summary>The form shown (under Xvfb it is not activated: the licence check is not passed), the article open on the 15Gradi tab.</summary>
     Public Function FormArticolo(ByVal strCodart As String) As FROMGARTI
         Dim frm As FROMGARTI = NuovoForm()
+        frm.Show()
         Assert.True(frm.ApriArticolo(strCodart))
+        frm.tsArti.SelectedTab = frm.SolnonexTabPage15Gradi
         Return frm
     End Function
 

@@ -10,10 +10,7 @@ Public Class GriglieTests
         Sql("INSERT INTO tabhhmetr VALUES (@p0, 'A1', 'M1')", Ditta)
         Sql("INSERT INTO tabhhmt VALUES (@p0, 'M2', 'Menzione due')", Ditta)
         Sql("INSERT INTO tabhhvr VALUES (@p0, 'ALI', 'Aglianico')", Ditta)
-        frm = NuovoForm()
-        frm.Show()
-        Assert.True(frm.ApriArticolo("A1"))
-        frm.tsArti.SelectedTab = frm.SolnonexTabPage15Gradi
+        frm = FormArticolo("A1")
         ce = frm.ce15Arti
     End Sub
 

@@ -7,10 +7,7 @@ Public Class ModificaTests
 
     Public Sub New()
         Prepara()
-        frm = NuovoForm()
-        frm.Show()
-        Assert.True(frm.ApriArticolo("A1"))
-        frm.tsArti.SelectedTab = frm.SolnonexTabPage15Gradi
+        frm = FormArticolo("A1")
         ce = frm.ce15Arti
     End Sub
 
