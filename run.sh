@@ -20,10 +20,20 @@ PSQL="psql -q -h 127.0.0.1 -p $PORT -U postgres -v ON_ERROR_STOP=1"
 $PSQL -c "DROP DATABASE IF EXISTS sytavan" -c "CREATE DATABASE sytavan" >/dev/null
 $PSQL -d sytavan -f db/schema.sql >/dev/null
 export SYTAVAN_DB="Host=127.0.0.1;Port=$PORT;Username=postgres;Database=sytavan"
-export MONO_IOMAP=all
+# No MSBuild node outlives a command: a reused node would start the tests without the test display.
+export MSBUILDDISABLENODEREUSE=1
 
 case "$1" in
-  test) dotnet build tests -v q -nologo && xvfb-run -a dotnet test tests --no-build ;;
+  test)
+    dotnet build tests -v q -nologo
+    LOG=$(mktemp)
+    # Mono's Windows Forms now and then fails to open the new Xvfb display at start ("Could not open
+    # display"); such a run is repeated, up to three times. Any other failure ends the command.
+    for try in 1 2 3; do
+      set +e; xvfb-run -a dotnet test tests --no-build 2>&1 | tee "$LOG"; rc=${PIPESTATUS[0]}; set -e
+      grep -q "Could not open display" "$LOG" || break
+    done
+    exit $rc ;;
   start) dotnet build example -v q -nologo && mono example/bin/Debug/net48/Example.exe ;;
   *) echo "usage: $0 test|start"; exit 2 ;;
 esac
