@@ -20,8 +20,6 @@ PSQL="psql -q -h 127.0.0.1 -p $PORT -U postgres -v ON_ERROR_STOP=1"
 $PSQL -c "DROP DATABASE IF EXISTS sytavan" -c "CREATE DATABASE sytavan" >/dev/null
 $PSQL -d sytavan -f db/schema.sql >/dev/null
 export SYTAVAN_DB="Host=127.0.0.1;Port=$PORT;Username=postgres;Database=sytavan"
-# No MSBuild node outlives a command: a reused node would start the tests without the test display.
-export MSBUILDDISABLENODEREUSE=1
 
 case "$1" in
   test)
