@@ -122,6 +122,7 @@ Namespace SytaVan
                     ctl.DataBindings.Clear()
                     Dim b As New Binding(strProp, dcLegato, dtt.Columns(strCampo.Substring(dtt.TableName.Length + 1)).ColumnName, True, modo, "", strFormato)
                     If TypeOf ctl Is SOLNONEXTextBoxNum Then AddHandler b.Parse, AddressOf ControllaLimiti
+                    If strFormato <> "" Then AddHandler b.Format, AddressOf FormattaValore
                     ctl.DataBindings.Add(b)
                 End If
                 LegaControlli(dtt, ctl)
@@ -134,6 +135,11 @@ Namespace SytaVan
             For Each b As Binding In ctl.DataBindings
                 b.WriteValue()
             Next
+        End Sub
+
+        ''' <summary>A number or date is shown in the field's format.</summary>
+        Private Sub FormattaValore(ByVal sender As Object, ByVal e As ConvertEventArgs)
+            If TypeOf e.Value Is IFormattable Then e.Value = CType(e.Value, IFormattable).ToString(CType(sender, Binding).FormatString, Nothing)
         End Sub
 
         ''' <summary>A number outside the field's bounds is refused: the row keeps its value.</summary>

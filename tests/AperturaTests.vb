@@ -23,6 +23,8 @@ Public Class AperturaTests
         Dim ce As SOLNONEX15ARTI = Apri("A1")
         Assert.True(frm.SolnonexTabPage15Gradi.Visible)
         Assert.Equal("01", ce.edAr_hhcodcategoria.Text)
+        Assert.Equal(12.5D.ToString("#,##0.00"), ce.edAr_hhgradalc.Text)
+        Assert.Equal("5", ce.edAr_hhannata.Text)
         Assert.Equal("Vino", ce.lbXx_hhcodcategoria.Text)
         Assert.Equal("Chianti", ce.lbXx_hhcodDOPIGP.Text)
         Assert.Equal("Rosso", ce.lbXx_hhcodcolore.Text)

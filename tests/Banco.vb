@@ -47,7 +47,7 @@ Public Module Banco
         Sql("UPDATE tabhhct SET tb_unmis = CASE tb_codhhct WHEN '05' THEN 'KG' ELSE 'L' END")
         Sql("INSERT INTO tabhhvi (codditt, tb_codhhvi, tb_deshhvi) VALUES (@p0, 5, 'Vitigno cinque')", Ditta)
         Sql("INSERT INTO tabhhcn (codditt, tb_codhhcn, tb_deshhcn) VALUES (@p0, 3, 'Pallet')", Ditta)
-        Sql("INSERT INTO artico (codditt, ar_codart, ar_descr, ar_unmis, ar_hhcodcategoria, ar_hhcoddopigp, ar_hhcodcolore, ar_hhcodviti) VALUES (@p0, 'A1', 'Chianti 0.75', 'L', '01', 'D0000000R0000A', 'R', 5)", Ditta)
+        Sql("INSERT INTO artico (codditt, ar_codart, ar_descr, ar_unmis, ar_hhcodcategoria, ar_hhcoddopigp, ar_hhcodcolore, ar_hhcodviti, ar_hhgradalc, ar_hhannata) VALUES (@p0, 'A1', 'Chianti 0.75', 'L', '01', 'D0000000R0000A', 'R', 5, 12.5, 5)", Ditta)
         Sql("INSERT INTO tabhhvari VALUES (@p0, 'A1', 'SAN', 60), (@p0, 'A1', 'MER', 40)", Ditta)
         Sql("INSERT INTO tabhhpren VALUES (@p0, 'A1', 'P1')", Ditta)
         Sql("INSERT INTO tabhhpapr VALUES (@p0, 'A1', 'IT')", Ditta)

@@ -61,7 +61,7 @@ Public Class SalvataggioTests
     Public Sub IdTelematicoEChiaveDevonoCorrispondereTraGliArticoli()
         Sql("INSERT INTO artico (codditt, ar_codart, ar_hhidtelematico, ar_hhcodcategoria) VALUES (@p0, 'B1', 'T1', '05')", Ditta)
         Sql("INSERT INTO artico (codditt, ar_codart, ar_hhidtelematico) SELECT codditt, 'C1', 'T2' FROM artico WHERE ar_codart = 'A1'")
-        Sql("UPDATE artico SET (ar_hhcodcategoria, ar_hhcoddopigp, ar_hhcodcolore, ar_hhcodviti) = (SELECT ar_hhcodcategoria, ar_hhcoddopigp, ar_hhcodcolore, ar_hhcodviti FROM artico WHERE ar_codart = 'A1') WHERE ar_codart = 'C1'")
+        Sql("UPDATE artico SET (ar_hhcodcategoria, ar_hhcoddopigp, ar_hhcodcolore, ar_hhannata) = (SELECT ar_hhcodcategoria, ar_hhcoddopigp, ar_hhcodcolore, ar_hhannata FROM artico WHERE ar_codart = 'A1') WHERE ar_codart = 'C1'")
         Sql("INSERT INTO tabhhvari SELECT codditt, 'C1', vr_codhhvr, vr_percentuale FROM tabhhvari WHERE vr_codart = 'A1'")
         Sql("INSERT INTO tabhhpren VALUES (@p0, 'C1', 'P1')", Ditta)
         Sql("INSERT INTO tabhhpapr VALUES (@p0, 'C1', 'IT')", Ditta)
