@@ -6,7 +6,7 @@ set -e
 cd "$(dirname "$0")"
 PORT=${SYTAVAN_PGPORT:-55432}
 BIN=/usr/lib/postgresql/15/bin
-DATA=$PWD/.pgdata
+DATA=${TMPDIR:-/tmp}/sytavan-pgdata-$PORT
 as_pg() { if [ "$(id -u)" = 0 ]; then su postgres -c "$1"; else sh -c "$1"; fi; }
 
 if ! pg_isready -q -h 127.0.0.1 -p "$PORT"; then

@@ -250,7 +250,6 @@ Namespace SytaVan
 
         Public Function SOLNONEXDeleteRigaCorrente(ByVal dc As BindingSource, ByVal bChiedi As Boolean, ByVal oParam As Object) As Boolean
             If dc Is Nothing OrElse dc.Current Is Nothing Then Return False
-            If bChiedi AndAlso MessageBox.Show("Eliminare la riga?", "", MessageBoxButtons.YesNo) <> DialogResult.Yes Then Return False
             dc.RemoveCurrent()
             Return True
         End Function

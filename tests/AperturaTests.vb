@@ -28,6 +28,7 @@ Public Class AperturaTests
         Assert.Equal("Vino", ce.lbXx_hhcodcategoria.Text)
         Assert.Equal("Chianti", ce.lbXx_hhcodDOPIGP.Text)
         Assert.Equal("Rosso", ce.lbXx_hhcodcolore.Text)
+        Assert.Equal("Vitigno cinque", frm.oCleArti.dtrArtiRow("xx_hhcodviti"))
         Assert.Equal("La categoria scelta prevede l'unità di misura L presente sull'articolo come UM principale.", ce.lbVerificaUM.Text)
         Assert.Equal({"Sangiovese", "Merlot"}, frm.dcVarieta.List.Cast(Of DataRowView).Select(Function(r) r("xx_deshhvr").ToString))
         Assert.Equal("Pratica uno", CType(frm.dcPraticheEnologiche(0), DataRowView)("xx_deshhpe"))

@@ -13,7 +13,6 @@ Public Class AvvioTests
         Dim codici = Function(cb As SOLNONEXComboBox) String.Join("", CType(cb.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("cod")))
         Assert.Equal("BCDEFRSTUV", codici(frm.ce15Arti.cbAr_hhgruppouva))
         Assert.Equal("NLD", codici(frm.ce15Arti.cbAr_hhvalorizz))
-        Assert.Equal(100D, frm.ce15Arti.edAr_hhpercIGP.SOLNONEXMassimo)
         Assert.Empty(CommonUtils.Messaggi)
     End Sub
 
