@@ -75,3 +75,26 @@ Public Module Banco
     End Function
 
 End Module
+
+''' <summary>Base of the tests on the article form: the database prepared, each form disposed when replaced and at the end.</summary>
+Public MustInherit Class TestSulForm
+    Implements IDisposable
+
+    Protected frm As FROMGARTI
+
+    Protected Sub New()
+        Prepara()
+    End Sub
+
+    ''' <summary>The article open on a new form (FormArticolo), in place of the one before.</summary>
+    Protected Function Apri(ByVal strCodart As String) As FROMGARTI
+        If frm IsNot Nothing Then frm.Dispose()
+        frm = FormArticolo(strCodart)
+        Return frm
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If frm IsNot Nothing Then frm.Dispose()
+    End Sub
+
+End Class

@@ -1,21 +1,14 @@
 ''' <summary>Job 4: the four grids, edited with the toolbar's new, delete and restore items.</summary>
 Public Class GriglieTests
-    Implements IDisposable
+    Inherits TestSulForm
 
-    Private ReadOnly frm As FROMGARTI
     Private ReadOnly ce As SOLNONEX15ARTI
 
     Public Sub New()
-        Prepara()
         Sql("INSERT INTO tabhhmetr VALUES (@p0, 'A1', 'M1')", Ditta)
         Sql("INSERT INTO tabhhmt VALUES (@p0, 'M2', 'Menzione due')", Ditta)
         Sql("INSERT INTO tabhhvr VALUES (@p0, 'ALI', 'Aglianico')", Ditta)
-        frm = FormArticolo("A1")
-        ce = frm.ce15Arti
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        frm.Dispose()
+        ce = Apri("A1").ce15Arti
     End Sub
 
     ''' <summary>Each grid with its list, code column, a new valid code (and its description), a code the article has.</summary>

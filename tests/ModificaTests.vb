@@ -1,18 +1,11 @@
 ''' <summary>Job 3: a wine field edited in the tab runs the entity's checks, fills descriptions and derived fields.</summary>
 Public Class ModificaTests
-    Implements IDisposable
+    Inherits TestSulForm
 
-    Private ReadOnly frm As FROMGARTI
     Private ReadOnly ce As SOLNONEX15ARTI
 
     Public Sub New()
-        Prepara()
-        frm = FormArticolo("A1")
-        ce = frm.ce15Arti
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        frm.Dispose()
+        ce = Apri("A1").ce15Arti
     End Sub
 
     ''' <summary>Types the value in the field and leaves it: the binding writes it to the article row.</summary>

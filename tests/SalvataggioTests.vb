@@ -1,22 +1,6 @@
 ''' <summary>Job 5: saving and deleting an article: the child tables replaced, the telematic checks, the validation.</summary>
 Public Class SalvataggioTests
-    Implements IDisposable
-
-    Private frm As FROMGARTI
-
-    Public Sub New()
-        Prepara()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        If frm IsNot Nothing Then frm.Dispose()
-    End Sub
-
-    Private Function Apri(ByVal strCodart As String) As ArticleWineEditor
-        If frm IsNot Nothing Then frm.Dispose()
-        frm = FormArticolo(strCodart)
-        Return CType(frm.oCleArti, ArticleWineEditor)
-    End Function
+    Inherits TestSulForm
 
     ''' <summary>The host's save: TestPreSalva, then Salva(False).</summary>
     Private Function Salva(ByVal oCle As ArticleWineEditor) As Boolean
@@ -29,7 +13,7 @@ Public Class SalvataggioTests
 
     <Fact>
     Public Sub SalvareSostituisceLeRigheDelleTabelleFiglie()
-        Dim oCle As ArticleWineEditor = Apri("A1")
+        Dim oCle As ArticleWineEditor = Apri("A1").oClfArti
         frm.ActiveControl = frm.ce15Arti.grPraticheEnologiche
         frm.tlbRecordNuovo.PerformClick()
         CType(frm.dcPraticheEnologiche.Current, DataRowView)("pe_codhhpe") = "P2"
@@ -50,7 +34,7 @@ Public Class SalvataggioTests
 
     <Fact>
     Public Sub UnIdTelematicoConUnArticoloIncompletoNonESalvato()
-        Dim oCle As ArticleWineEditor = Apri("A1")
+        Dim oCle As ArticleWineEditor = Apri("A1").oClfArti
         oCle.dtrArtiRow("ar_hhidtelematico") = "T1"
         Assert.False(Salva(oCle))
         Assert.StartsWith("L'articolo A1 non è valido. Verificare i dati inseriti. Campi obbligatori vuoti: Atto/Certificato", CommonUtils.Messaggi.Single)
@@ -65,19 +49,19 @@ Public Class SalvataggioTests
         Sql("INSERT INTO tabhhvari SELECT codditt, 'C1', vr_codhhvr, vr_percentuale FROM tabhhvari WHERE vr_codart = 'A1'")
         Sql("INSERT INTO tabhhpren VALUES (@p0, 'C1', 'P1')", Ditta)
         Sql("INSERT INTO tabhhpapr VALUES (@p0, 'C1', 'IT')", Ditta)
-        Dim oCle As ArticleWineEditor = Apri("A1")
+        Dim oCle As ArticleWineEditor = Apri("A1").oClfArti
         oCle.dtrArtiRow("ar_hhidtelematico") = "T1"
         Salva(oCle)
         CommonUtils.Messaggi.Clear()
-        Assert.False(Apri("B1").TestPreSalva())
+        Assert.False(Apri("B1").oClfArti.TestPreSalva())
         Assert.Equal({"Esistono articoli (A1;) con questo id telematico (T1) che hanno campi chiave diversi"}, CommonUtils.Messaggi)
-        Assert.False(Apri("C1").TestPreSalva())
+        Assert.False(Apri("C1").oClfArti.TestPreSalva())
         Assert.Equal({"Esistono articoli (A1;) con id telematico diverso da quello indicato (T2), ma campi chiave uguali"}, CommonUtils.Messaggi)
     End Sub
 
     <Fact>
     Public Sub CancellareTogliArticoloERigheFiglie()
-        Assert.True(Apri("A1").Salva(True))
+        Assert.True(Apri("A1").oClfArti.Salva(True))
         Assert.Equal(0L, Valore("SELECT count(*) FROM artico WHERE ar_codart = 'A1'"))
         Assert.Equal("", Salvati("tabhhpren", "pe_codhhpe") & Salvati("tabhhvari", "vr_codhhvr") & Salvati("tabhhpapr", "pp_codhhpp"))
     End Sub
