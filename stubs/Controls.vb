@@ -1,6 +1,5 @@
 ' Stand-in for the ERP host's SOLNONEX controls (the host is not rebuilt): Windows Forms controls on the
 ' DevExpress replacement, with the parameters, data fields and grid actions the module calls.
-Imports System.ComponentModel
 
 Namespace SytaVan
 

@@ -118,9 +118,10 @@ Namespace SytaVan
                     strCampo = CType(ctl, SOLNONEXComboBox).SOLNONEXDbField
                     strProp = "SelectedValue"
                 End If
-                If strCampo.ToUpper.StartsWith(dtt.TableName.ToUpper & ".") AndAlso dtt.Columns.Contains(strCampo.Substring(dtt.TableName.Length + 1)) Then
+                Dim strColonna As String = If(strCampo.ToUpper.StartsWith(dtt.TableName.ToUpper & "."), strCampo.Substring(dtt.TableName.Length + 1), "")
+                If dtt.Columns.Contains(strColonna) Then
                     ctl.DataBindings.Clear()
-                    Dim b As New Binding(strProp, dcLegato, dtt.Columns(strCampo.Substring(dtt.TableName.Length + 1)).ColumnName, True, modo, "", strFormato)
+                    Dim b As New Binding(strProp, dcLegato, dtt.Columns(strColonna).ColumnName, True, modo, "", strFormato)
                     If TypeOf ctl Is SOLNONEXTextBoxNum Then AddHandler b.Parse, AddressOf ControllaLimiti
                     If strFormato <> "" Then AddHandler b.Format, AddressOf FormattaValore
                     ctl.DataBindings.Add(b)
