@@ -36,6 +36,11 @@ Namespace SytaVan
         Public Sub SOLNONEXSetRichiesto()
             SOLNONEXRichiesto = True
         End Sub
+
+        Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
+            If TypeOf FindForm() Is FRM__CHIL Then CType(FindForm(), FRM__CHIL).ScriviValore(Me)
+            MyBase.OnValidating(e)
+        End Sub
     End Class
 
     Public Class SOLNONEXTextBoxStr

@@ -86,13 +86,15 @@ Namespace SytaVan
         ''' <summary>
         ''' Binds every control inside ctlContenitore whose SOLNONEXDbField names a column of the table of dc
         ''' ("TABLE.column"): text in its format, check boxes by their S/N value, combos by code. A text reaches
-        ''' the row when the field is left, a check box or combo when it changes; after each change of the row
-        ''' every field of dc is read again, so a refused value shows again and the descriptions follow.
+        ''' the row when the field is left, a check box or combo when it changes, and only if it differs from the
+        ''' row's value last shown in it; after each change of the row every field of dc is read again, so a
+        ''' refused value shows again and the descriptions follow.
         ''' </summary>
         Public Sub SOLNONEXFormAddDataBinding(ByVal dc As BindingSource, ByVal ctlContenitore As Control)
             Dim dtt As DataTable = TryCast(dc.DataSource, DataTable)
             If dtt Is Nothing Then Exit Sub
             dcLegato = dc
+            mostrati.Clear()
             RemoveHandler dtt.ColumnChanged, AddressOf RileggiCampi
             AddHandler dtt.ColumnChanged, AddressOf RileggiCampi
             LegaControlli(dtt, ctlContenitore)
@@ -100,17 +102,16 @@ Namespace SytaVan
 
         Private dcLegato As BindingSource
         Private bRilettura As Boolean
+        Private ReadOnly mostrati As New Dictionary(Of Binding, Object)
 
         Private Sub LegaControlli(ByVal dtt As DataTable, ByVal ctlContenitore As Control)
             For Each ctl As Control In ctlContenitore.Controls
                 Dim strCampo As String = "", strProp As String = "Text", strFormato As String = ""
-                Dim modo As DataSourceUpdateMode = DataSourceUpdateMode.OnValidation
                 If TypeOf ctl Is SOLNONEXTextBox Then
                     strCampo = CType(ctl, SOLNONEXTextBox).SOLNONEXDbField
                     strFormato = CType(ctl, SOLNONEXTextBox).SOLNONEXFormato
                 ElseIf TypeOf ctl Is SOLNONEXLabel Then
                     strCampo = CType(ctl, SOLNONEXLabel).SOLNONEXDbField
-                    modo = DataSourceUpdateMode.Never
                 ElseIf TypeOf ctl Is SOLNONEXCheckBox Then
                     strCampo = CType(ctl, SOLNONEXCheckBox).SOLNONEXText.SOLNONEXDbField
                     strProp = "SOLNONEXValue"
@@ -121,26 +122,28 @@ Namespace SytaVan
                 Dim strColonna As String = If(strCampo.ToUpper.StartsWith(dtt.TableName.ToUpper & "."), strCampo.Substring(dtt.TableName.Length + 1), "")
                 If dtt.Columns.Contains(strColonna) Then
                     ctl.DataBindings.Clear()
-                    Dim b As New Binding(strProp, dcLegato, dtt.Columns(strColonna).ColumnName, True, modo, "", strFormato)
+                    Dim b As New Binding(strProp, dcLegato, dtt.Columns(strColonna).ColumnName, True, DataSourceUpdateMode.Never, "", strFormato)
                     If TypeOf ctl Is SOLNONEXTextBoxNum Then AddHandler b.Parse, AddressOf ControllaLimiti
-                    If strFormato <> "" Then AddHandler b.Format, AddressOf FormattaValore
+                    b.FormattingEnabled = True ' Mono's Binding drops the constructor's flag
+                    AddHandler b.Format, Sub(sender, e) mostrati.Remove(b)
+                    AddHandler b.BindingComplete, AddressOf ValoreMostrato
                     ctl.DataBindings.Add(b)
                 End If
                 LegaControlli(dtt, ctl)
             Next
         End Sub
 
-        ''' <summary>A check box or combo writes its value to the row as soon as it changes.</summary>
+        ''' <summary>A field left, or a check box or combo changed, writes its value to the row if it differs from the one last shown.</summary>
         Friend Sub ScriviValore(ByVal ctl As Control)
             If bRilettura Then Exit Sub
             For Each b As Binding In ctl.DataBindings
-                b.WriteValue()
+                If mostrati.ContainsKey(b) AndAlso Not Equals(mostrati(b), CallByName(ctl, b.PropertyName, CallType.Get)) Then b.WriteValue()
             Next
         End Sub
 
-        ''' <summary>A number or date is shown in the field's format.</summary>
-        Private Sub FormattaValore(ByVal sender As Object, ByVal e As ConvertEventArgs)
-            If TypeOf e.Value Is IFormattable Then e.Value = CType(e.Value, IFormattable).ToString(CType(sender, Binding).FormatString, Nothing)
+        ''' <summary>The value the binding has just shown in its field.</summary>
+        Private Sub ValoreMostrato(ByVal sender As Object, ByVal e As BindingCompleteEventArgs)
+            If e.BindingCompleteContext = BindingCompleteContext.ControlUpdate Then mostrati(e.Binding) = CallByName(e.Binding.Control, e.Binding.PropertyName, CallType.Get)
         End Sub
 
         ''' <summary>A number outside the field's bounds is refused: the row keeps its value.</summary>

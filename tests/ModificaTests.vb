@@ -127,6 +127,22 @@ Public Class ModificaTests
     End Sub
 
     <Fact>
+    Public Sub UnCampoLasciatoSenzaDigitareNonCambiaLArticolo()
+        frm.ActiveControl = ce.edAr_hhcodDOPIGP
+        frm.ActiveControl = ce.edAr_hhcoddbvuotiforn
+        frm.ActiveControl = ce.edAr_hhcodcategoria
+        Assert.Equal("", Riga("ar_hhprovenienza"))
+        Assert.Equal("", Riga("ar_hhcodclassificazione"))
+        Assert.Empty(CommonUtils.Messaggi)
+        Assert.False(frm.oCleArti.bHasChanges)
+        frm.ActiveControl = ce.edAr_hhcodDOPIGP
+        ce.edAr_hhcodDOPIGP.Text = "d0000000r0000a"
+        frm.ActiveControl = ce.edAr_hhcodcategoria
+        Assert.Equal("01", Riga("ar_hhprovenienza"))
+        Assert.Equal("D", Riga("ar_hhcodclassificazione"))
+    End Sub
+
+    <Fact>
     Public Sub UnaPercentualeOltreCentoNonArrivaAllaRiga()
         Digita(ce.edAr_hhpercIGP, "150")
         Assert.Equal(0D, CDec(Riga("ar_hhpercigp")))
