@@ -705,6 +705,7 @@ Public Class ArticleWineEditor
     Public Overridable Sub BeforeColUpdate_ar_hhcoddbvuotiforn(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
         Try
             If Trim(CommonUtils.NTSCStr(e.ProposedValue)) <> "" And (InStr(CommonUtils.NTSCStr(e.ProposedValue), "'") <> 0 Or InStr(CommonUtils.NTSCStr(e.ProposedValue), "|") <> 0) Then
+                e.ProposedValue = e.Row(e.Column.ColumnName)
                 Me.ThrowRemoteEvent(New SOLNONEXEventArgs("", Me.oApp.Tr(Me, 128557402032095452, "Il Codice distinta base non può contenere apici semplici ed il carattere | (pipe).")))
             Else
                 e.ProposedValue = UCase(CommonUtils.NTSCStr(e.ProposedValue))

@@ -9,7 +9,7 @@ Public Class WineArticleStore
 	Inherits CLDMGARTI
 
 	''' <summary>
-	''' Returns True when MOVMAG holds at least one movement for this article flagged
+	''' Returns True when MOVMAG holds at least one movement of the company for this article flagged
 	''' mm_hhfltelematico = 'S'. PDB_GetCampoTabella answers "0" for no match and "" on error, so a
 	''' failed lookup also returns True.
 	''' </summary>
@@ -20,7 +20,7 @@ Public Class WineArticleStore
 
 		Try
 
-			strRetValue = NTSCStr(PDB_GetCampoTabella("MOVMAG", "mm_codart", "mm_hhfltelematico='S' and mm_codart=" & CStrSQL(strCodart)))
+			strRetValue = NTSCStr(PDB_GetCampoTabella("MOVMAG", "mm_codart", "mm_hhfltelematico='S' and codditt=" & CStrSQL(strDitta) & " and mm_codart=" & CStrSQL(strCodart)))
 
 			' Any answer other than the "0" sentinel counts as a match, including the empty string
 			' returned when the lookup throws.
@@ -103,6 +103,10 @@ Public Class WineArticleStore
 			Return True
 
 		Catch ex As Exception
+			If connPar IsNot Nothing Then
+				Me.AnnullaTrans()
+				connPar.Close()
+			End If
 			GestErr(ex, Me, strQuery)
 			Exit Function
 		End Try
@@ -573,7 +577,7 @@ Public Class WineArticleStore
 		Catch ex As Exception
 
 			If IsInTrans Then Me.AnnullaTrans()
-			If connection.State = ConnectionState.Open Then connection.Close()
+			If connection IsNot Nothing AndAlso connection.State = ConnectionState.Open Then connection.Close()
 
 			PDB_TestIdTelematico = False
 
@@ -653,7 +657,7 @@ Public Class WineArticleStore
 		Catch ex As Exception
 
 			If IsInTrans Then Me.AnnullaTrans()
-			If connection.State = ConnectionState.Open Then connection.Close()
+			If connection IsNot Nothing AndAlso connection.State = ConnectionState.Open Then connection.Close()
 
 			PDB_SalvaPraticheEnologiche = False
 
@@ -726,7 +730,7 @@ Public Class WineArticleStore
 		Catch ex As Exception
 
 			If IsInTrans Then Me.AnnullaTrans()
-			If connection.State = ConnectionState.Open Then connection.Close()
+			If connection IsNot Nothing AndAlso connection.State = ConnectionState.Open Then connection.Close()
 
 			PDB_SalvaMenzioniTradizionali = False
 
@@ -799,7 +803,7 @@ Public Class WineArticleStore
 		Catch ex As Exception
 
 			If IsInTrans Then Me.AnnullaTrans()
-			If connection.State = ConnectionState.Open Then connection.Close()
+			If connection IsNot Nothing AndAlso connection.State = ConnectionState.Open Then connection.Close()
 
 			PDB_SalvaVarieta = False
 
@@ -872,7 +876,7 @@ Public Class WineArticleStore
 		Catch ex As Exception
 
 			If IsInTrans Then Me.AnnullaTrans()
-			If connection.State = ConnectionState.Open Then connection.Close()
+			If connection IsNot Nothing AndAlso connection.State = ConnectionState.Open Then connection.Close()
 
 			PDB_SalvaPaesiProvenienza = False
 
@@ -918,6 +922,7 @@ Public Class WineArticleStore
 
 		Catch ex As Exception
 			If IsInTrans Then Me.AnnullaTrans()
+			If Conn IsNot Nothing Then Conn.Close()
 			GestErr(ex, Me, strSQL)
 			PDB_GetCampoTabella = ""
 			Exit Function

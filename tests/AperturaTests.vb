@@ -50,6 +50,7 @@ Public Class AperturaTests
 
     <Fact>
     Public Sub UnMovimentoTelematicoBloccaICampiChiaveELeGriglie()
+        Sql("INSERT INTO movmag VALUES ('ALTRA', 'A1', 'S')")
         Dim ce As SOLNONEX15ARTI = Apri("A1").ce15Arti
         Assert.True(ce.edAr_hhcodcategoria.Enabled)
         Assert.True(ce.grVarieta.Enabled)

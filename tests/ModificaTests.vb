@@ -122,6 +122,7 @@ Public Class ModificaTests
         Assert.Equal("Non esiste distinta base per questo articolo", CommonUtils.Messaggi.Last)
         Digita(ce.edAr_hhcoddbvuotiforn, "A|B")
         Assert.StartsWith("Il Codice distinta base non può contenere apici", CommonUtils.Messaggi.Last)
+        Assert.Equal("DB1", Riga("ar_hhcoddbvuotiforn"))
         Digita(ce.edAr_hhnumcertDOP, "ab12")
         Assert.Equal("AB12", ce.edAr_hhnumcertDOP.Text)
     End Sub

@@ -57,6 +57,10 @@ Public Class SalvataggioTests
         Assert.Equal({"Esistono articoli (A1;) con questo id telematico (T1) che hanno campi chiave diversi"}, CommonUtils.Messaggi)
         Assert.False(Apri("C1").oClfArti.TestPreSalva())
         Assert.Equal({"Esistono articoli (A1;) con id telematico diverso da quello indicato (T2), ma campi chiave uguali"}, CommonUtils.Messaggi)
+        frm.oApp.strConnessione = New Npgsql.NpgsqlConnectionStringBuilder(frm.oApp.strConnessione) With {.Database = "assente"}.ToString
+        CommonUtils.Messaggi.Clear()
+        Assert.False(frm.oClfArti.TestPreSalva())
+        Assert.Contains("SELECT ar_codart FROM artico", CommonUtils.Messaggi.Single)
     End Sub
 
     <Fact>
