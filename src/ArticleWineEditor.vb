@@ -876,8 +876,6 @@ Public Class ArticleWineEditor
     Public Overridable Sub BeforeColUpdatePraticheEnologiche(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
         Dim sTable As String = ""
         Try
-            'inizializzazioni obbligatorie delle variabili
-            Dim MemNumRev As Boolean = False
             If CommonUtils.ValoriUguali(e.ProposedValue.ToString(), e.Row(e.Column.ColumnName).ToString()) Then
                 'if the old and proposed values are equal
                 strPrevCelValue = e.Column.ColumnName.ToUpper & ";"
@@ -931,8 +929,6 @@ Public Class ArticleWineEditor
     Public Overridable Sub BeforeColUpdateMenzioniTradizionali(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
         Dim sTable As String = ""
         Try
-            'inizializzazioni obbligatorie delle variabili
-            Dim MemNumRev As Boolean = False
             If CommonUtils.ValoriUguali(e.ProposedValue.ToString(), e.Row(e.Column.ColumnName).ToString()) Then
                 'if the old and proposed values are equal
                 strPrevCelValue = e.Column.ColumnName.ToUpper & ";"
@@ -982,8 +978,6 @@ Public Class ArticleWineEditor
     Public Overridable Sub BeforeColUpdateVarieta(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
         Dim sTable As String = ""
         Try
-            'inizializzazioni obbligatorie delle variabili
-            Dim MemNumRev As Boolean = False
             If CommonUtils.ValoriUguali(e.ProposedValue.ToString(), e.Row(e.Column.ColumnName).ToString()) Then
                 'if the old and proposed values are equal
                 strPrevCelValue = e.Column.ColumnName.ToUpper & ";"
@@ -1035,8 +1029,6 @@ Public Class ArticleWineEditor
     Public Overridable Sub BeforeColUpdatePaesiProvenienza(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
         Dim sTable As String = ""
         Try
-            'inizializzazioni obbligatorie delle variabili
-            Dim MemNumRev As Boolean = False
             If CommonUtils.ValoriUguali(e.ProposedValue.ToString(), e.Row(e.Column.ColumnName).ToString()) Then
                 'if the old and proposed values are equal
                 strPrevCelValue = e.Column.ColumnName.ToUpper & ";"
@@ -1173,7 +1165,6 @@ Public Class ArticleWineEditor
     ''' </summary>
     Public Overridable Sub BeforeColUpdatePaesiProvenienza_pp_codhhpp(ByVal sender As Object, ByVal e As System.Data.DataColumnChangeEventArgs)
         Dim dttTabelle As New DataTable
-        Dim strDato2 As String = ""
         Dim dtrTrovate() As DataRow = Nothing 'array di datarow serve per fare cicli all'interno e verificare se codice e quantita` non sono già presenti come righe
         Try
             If e.ProposedValue.ToString <> e.ProposedValue.ToString.ToUpper Then e.ProposedValue = e.ProposedValue.ToString.ToUpper

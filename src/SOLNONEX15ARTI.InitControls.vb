@@ -236,7 +236,6 @@ Partial Public Class SOLNONEX15ARTI
     End Sub
 
     Public Sub GestisciEventiEntity(ByVal sender As Object, ByRef e As SOLNONEXEventArgs)
-        Dim ctlParent As Control = Nothing
         Try
 
             ' Entity events are handled by the parent form; this panel adds nothing of its own.

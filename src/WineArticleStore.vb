@@ -118,8 +118,6 @@ Public Class WineArticleStore
 	''' </summary>
 	Public Overrides Function GetDataApri(ByVal strDitta As String, ByVal strQuery As String, ByVal strCodArt As String, ByRef ds As System.Data.DataSet, ByVal strOrderBy As String) As Boolean
 		Dim bRetVal As Boolean = MyBase.GetDataApri(strDitta, strQuery, strCodArt, ds, strOrderBy)
-		Dim strTmpQuery As String = ""
-		Dim strTmp As String = ""
 		If bRetVal = True Then
 			Try
 
@@ -248,7 +246,6 @@ Public Class WineArticleStore
 		'************************************************************************************
 		' Aggiunge campi necessari per la gestione degli articoli relativi alle cative
 		'************************************************************************************
-		Dim strTmpQuery As String = ""
 		Dim strTmp As String = ""
 		
 
@@ -542,9 +539,6 @@ Public Class WineArticleStore
 		Referenze2 = ""
 
 		Dim strTmpQuery As String = ""
-		Dim strTmp As String = ""
-		Dim connection As DbConnection = Nothing
-		Dim iNumRec As Integer = 0
 		Dim rsTmp As New DataTable
 
 
@@ -577,7 +571,6 @@ Public Class WineArticleStore
 		Catch ex As Exception
 
 			If IsInTrans Then Me.AnnullaTrans()
-			If connection IsNot Nothing AndAlso connection.State = ConnectionState.Open Then connection.Close()
 
 			PDB_TestIdTelematico = False
 
@@ -598,7 +591,6 @@ Public Class WineArticleStore
 		Dim strValues As String = ""
 		Dim connection As DbConnection = Nothing
 		Dim iNumRec As Integer = 0
-		Dim rsTmp As New DataTable
 
 
 		Try
@@ -676,7 +668,6 @@ Public Class WineArticleStore
 		Dim strValues As String = ""
 		Dim connection As DbConnection = Nothing
 		Dim iNumRec As Integer = 0
-		Dim rsTmp As New DataTable
 
 		Try
 
@@ -749,7 +740,6 @@ Public Class WineArticleStore
 		Dim strValues As String = ""
 		Dim connection As DbConnection = Nothing
 		Dim iNumRec As Integer = 0
-		Dim rsTmp As New DataTable
 
 		Try
 
@@ -822,7 +812,6 @@ Public Class WineArticleStore
 		Dim strValues As String = ""
 		Dim connection As DbConnection = Nothing
 		Dim iNumRec As Integer = 0
-		Dim rsTmp As New DataTable
 
 		Try
 
@@ -933,7 +922,6 @@ Public Class WineArticleStore
 		PDB_ValidazioneArticolo = False
 
 		Dim strTmpQuery As String = ""
-		Dim intAffectedRows As Integer = 0
 		Dim factory As System.Data.Common.DbProviderFactory = Nothing
 		Dim cmdTmp As System.Data.Common.DbCommand = Nothing
 
@@ -951,7 +939,7 @@ Public Class WineArticleStore
 			dbParam.Direction = ParameterDirection.InputOutput
 			cmdTmp.Parameters.Add(dbParam)
 
-			intAffectedRows = ExecuteSP(cmdTmp)
+			ExecuteSP(cmdTmp)
 			Ref1 = NTSCStr(dbParam.Value)
 
 			PDB_ValidazioneArticolo = True
