@@ -210,15 +210,15 @@ Public Class ArticleWineEditor
 
             ' An empty code leaves the derived fields as they are.
             If CommonUtils.NTSCStr(e.Row("ar_hhcoddopigp")) = "" Then Exit Sub
-            Dim codordine As String = CommonUtils.NTSCStr(e.Row("ar_hhcoddopigp"))
+            Dim strCodDOPIGP As String = CommonUtils.NTSCStr(e.Row("ar_hhcoddopigp"))
 
             ' Any DOP/IGP code forces the origin code to "01".
             e.Row("ar_hhprovenienza") = "01"
-            e.Row("ar_hhcodclassificazione") = codordine.Substring(0, 1)
-            e.Row("ar_hhcodcolore") = codordine.Substring(8, 1)
+            e.Row("ar_hhcodclassificazione") = strCodDOPIGP.Substring(0, 1)
+            e.Row("ar_hhcodcolore") = strCodDOPIGP.Substring(8, 1)
 
             ' Proposta con richiesta n. 1000297
-            Select Case codordine.Substring(13, 1)
+            Select Case strCodDOPIGP.Substring(13, 1)
                 Case "A"
                     If CommonUtils.NTSCStr(e.Row("ar_hhcodcategoria")) = "20" Or CommonUtils.NTSCStr(e.Row("ar_hhcodcategoria")) = "21" Or CommonUtils.NTSCStr(e.Row("ar_hhcodcategoria")) = "23" Then e.Row("ar_hhcodtenorezucchero") = "11"
                     If CommonUtils.NTSCStr(e.Row("ar_hhcodcategoria")) = "24" Or CommonUtils.NTSCStr(e.Row("ar_hhcodcategoria")) = "25" Or CommonUtils.NTSCStr(e.Row("ar_hhcodcategoria")) = "26" Or CommonUtils.NTSCStr(e.Row("ar_hhcodcategoria")) = "27" Then e.Row("ar_hhcodtenorezucchero") = "1"
@@ -1592,15 +1592,15 @@ Public Class ArticleWineEditor
     ''' </summary>
     Public Overridable Sub ControlloAggiornamentoDopIGP()
         Dim dttDopIGP As New DataTable
-        Dim dttDopIGPBE As New DataSet
+        Dim dsDopIGP As New DataSet
         Dim strMessaggio As String = ""
 
         Try
             If oClhArti.ValCodiceDb("1", strDittaCorrente, "TABHHDIBE", "N", strMessaggio, dttDopIGP, "", "", "") Then
                 If Not String.IsNullOrWhiteSpace(CommonUtils.NTSCStr(dttDopIGP.Rows(0)("tb_utentews"))) AndAlso Not String.IsNullOrWhiteSpace(CommonUtils.NTSCStr(dttDopIGP.Rows(0)("tb_passwordws"))) Then
-                    If oClhArti.LeggiTabellaSemplice(strDittaCorrente, "TABHHDI", dttDopIGPBE) Then
+                    If oClhArti.LeggiTabellaSemplice(strDittaCorrente, "TABHHDI", dsDopIGP) Then
                         ' Warns when the company's DOP/IGP table has no rows at all.
-                        If dttDopIGPBE IsNot Nothing AndAlso dttDopIGPBE.Tables.Contains("TABHHDI") AndAlso dttDopIGPBE.Tables("TABHHDI").Rows.Count = 0 Then
+                        If dsDopIGP IsNot Nothing AndAlso dsDopIGP.Tables.Contains("TABHHDI") AndAlso dsDopIGP.Tables("TABHHDI").Rows.Count = 0 Then
                             Me.ThrowRemoteEvent(New SOLNONEXEventArgs("", oApp.Tr(Me, 128182575973437548, "E' necessario procedere con l'aggiornamento dei codici DOP/IGP dal programma 'Nome DOP/IGP 6.8' (Menu T-5-7).")))
                         End If
                     End If
@@ -1618,7 +1618,7 @@ Public Class ArticleWineEditor
         Finally
             ' Both lookups are released even when a step fails.
             If dttDopIGP IsNot Nothing Then dttDopIGP.Clear()
-            If dttDopIGPBE IsNot Nothing Then dttDopIGPBE.Dispose()
+            If dsDopIGP IsNot Nothing Then dsDopIGP.Dispose()
         End Try
 
     End Sub

@@ -532,11 +532,11 @@ Public Class WineArticleStore
 	''' "A1;B2;"). An empty string means no clash. True only says the check ran, not that no clash
 	''' exists.
 	''' </summary>
-	Public Overridable Function PDB_TestIdTelematico(ByVal strDitta As String, ByVal strIdTelematico As String, ByVal strChiaveTelematico As String, ByRef Referenze1 As String, ByRef Referenze2 As String, ByVal strCodartCorrente As String) As Boolean
+	Public Overridable Function PDB_TestIdTelematico(ByVal strDitta As String, ByVal strIdTelematico As String, ByVal strChiaveTelematico As String, ByRef strCodartIDDiverso As String, ByRef strCodartChiaveDiversa As String, ByVal strCodartCorrente As String) As Boolean
 		PDB_TestIdTelematico = False
 
-		Referenze1 = ""
-		Referenze2 = ""
+		strCodartIDDiverso = ""
+		strCodartChiaveDiversa = ""
 
 		Dim strTmpQuery As String = ""
 		Dim rsTmp As New DataTable
@@ -548,21 +548,21 @@ Public Class WineArticleStore
 			'PARTO CON L'UNIRE CONTROLLI PER FAR VEDERE TUTTI GLI ERRORI CHE ESISTONO (SE CE NE SONO DIVERSI)
 
 			strTmpQuery = String.Format("SELECT ar_codart FROM artico WHERE codditt = {0} AND ar_hhidtelematico <> '' AND ar_hhidtelematico <> {1} AND ar_hhchiavetelematico = {2}", CStrSQL(strDitta), CStrSQL(strIdTelematico), CStrSQL(strChiaveTelematico))
-			' Referenze1 collects articles that use the same key under a different, non-empty id.
+			' strCodartIDDiverso collects articles that use the same key under a different, non-empty id.
 			rsTmp = OpenRecordset(strTmpQuery, connection:=Nothing)
 			If rsTmp.Rows.Count > 0 Then
 				For Each riga As DataRow In rsTmp.Rows
-					Referenze1 = Referenze1 & NTSCStr(riga.Item("ar_codart")) & ";"
+					strCodartIDDiverso = strCodartIDDiverso & NTSCStr(riga.Item("ar_codart")) & ";"
 				Next
 			End If
 
 			strTmpQuery = String.Format("SELECT ar_codart, ar_hhchiavetelematico FROM artico WHERE codditt = {0} AND ar_hhidtelematico = {1} AND ar_hhchiavetelematico > '' AND ar_hhchiavetelematico <> {2} AND ar_codart <> {3}", CStrSQL(strDitta), CStrSQL(strIdTelematico), CStrSQL(strChiaveTelematico), CStrSQL(strCodartCorrente))
-			' Referenze2 collects other articles with the same id but a different, non-empty key.
+			' strCodartChiaveDiversa collects other articles with the same id but a different, non-empty key.
 			' Both queries always run, so every clash can be shown at once.
 			rsTmp = OpenRecordset(strTmpQuery, connection:=Nothing)
 			If rsTmp.Rows.Count > 0 Then
 				For Each riga As DataRow In rsTmp.Rows
-					Referenze2 = Referenze2 & NTSCStr(riga.Item("ar_codart")) & ";"
+					strCodartChiaveDiversa = strCodartChiaveDiversa & NTSCStr(riga.Item("ar_codart")) & ";"
 				Next
 			End If
 
@@ -918,7 +918,7 @@ Public Class WineArticleStore
 		End Try
 	End Function
 
-	Public Overridable Function PDB_ValidazioneArticolo(ByVal strDitta As String, ByVal strCodart As String, ByRef Ref1 As String) As Boolean
+	Public Overridable Function PDB_ValidazioneArticolo(ByVal strDitta As String, ByVal strCodart As String, ByRef strMessaggio As String) As Boolean
 		PDB_ValidazioneArticolo = False
 
 		Dim strTmpQuery As String = ""
@@ -940,7 +940,7 @@ Public Class WineArticleStore
 			cmdTmp.Parameters.Add(dbParam)
 
 			ExecuteSP(cmdTmp)
-			Ref1 = NTSCStr(dbParam.Value)
+			strMessaggio = NTSCStr(dbParam.Value)
 
 			PDB_ValidazioneArticolo = True
 
