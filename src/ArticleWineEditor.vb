@@ -33,7 +33,7 @@ Public Class ArticleWineEditor
             Return Me.bPraticheEnologicheHasChanges_P.Value
         End Get
         Set(ByVal value As Boolean)
-            If Not Me.bPraticheEnologicheHasChanges_P.HasValue OrElse Not CBool(value = Me.bPraticheEnologicheHasChanges_P) Then Me.bPraticheEnologicheHasChanges_P = value
+            If Not Me.bPraticheEnologicheHasChanges_P.HasValue OrElse value <> Me.bPraticheEnologicheHasChanges_P Then Me.bPraticheEnologicheHasChanges_P = value
         End Set
     End Property
 
@@ -44,7 +44,7 @@ Public Class ArticleWineEditor
             Return Me.bMenzioniTradizionaliHasChanges_P.Value
         End Get
         Set(ByVal value As Boolean)
-            If Not Me.bMenzioniTradizionaliHasChanges_P.HasValue OrElse Not CBool(value = Me.bMenzioniTradizionaliHasChanges_P) Then Me.bMenzioniTradizionaliHasChanges_P = value
+            If Not Me.bMenzioniTradizionaliHasChanges_P.HasValue OrElse value <> Me.bMenzioniTradizionaliHasChanges_P Then Me.bMenzioniTradizionaliHasChanges_P = value
         End Set
     End Property
 
@@ -55,7 +55,7 @@ Public Class ArticleWineEditor
             Return Me.bVarietaHasChanges_P.Value
         End Get
         Set(ByVal value As Boolean)
-            If Not Me.bVarietaHasChanges_P.HasValue OrElse Not CBool(value = Me.bVarietaHasChanges_P) Then Me.bVarietaHasChanges_P = value
+            If Not Me.bVarietaHasChanges_P.HasValue OrElse value <> Me.bVarietaHasChanges_P Then Me.bVarietaHasChanges_P = value
         End Set
     End Property
 
@@ -66,7 +66,7 @@ Public Class ArticleWineEditor
             Return Me.bPaesiProvenienzaHasChanges_P.Value
         End Get
         Set(ByVal value As Boolean)
-            If Not Me.bPaesiProvenienzaHasChanges_P.HasValue OrElse Not CBool(value = Me.bPaesiProvenienzaHasChanges_P) Then Me.bPaesiProvenienzaHasChanges_P = value
+            If Not Me.bPaesiProvenienzaHasChanges_P.HasValue OrElse value <> Me.bPaesiProvenienzaHasChanges_P Then Me.bPaesiProvenienzaHasChanges_P = value
         End Set
     End Property
 
@@ -1060,7 +1060,7 @@ Public Class ArticleWineEditor
         Try
             If e.ProposedValue.ToString <> e.ProposedValue.ToString.ToUpper Then e.ProposedValue = e.ProposedValue.ToString.ToUpper
             ' The stored code is trimmed as well as upper-cased, so " ab " is kept as "AB".
-            e.ProposedValue = UCase(CommonUtils.NTSCStr(e.ProposedValue.ToString.Trim))
+            e.ProposedValue = UCase(e.ProposedValue.ToString.Trim)
             If e.ProposedValue.ToString.Trim = "" Then
                 e.Row("xx_deshhpe") = ""
             Else
@@ -1099,7 +1099,7 @@ Public Class ArticleWineEditor
         Dim dtrTrovate() As DataRow = Nothing 'array di datarow serve per fare cicli all'interno e verificare se codice e quantita` non sono già presenti come righe
         Try
             If e.ProposedValue.ToString <> e.ProposedValue.ToString.ToUpper Then e.ProposedValue = e.ProposedValue.ToString.ToUpper
-            e.ProposedValue = UCase(CommonUtils.NTSCStr(e.ProposedValue.ToString.Trim))
+            e.ProposedValue = UCase(e.ProposedValue.ToString.Trim)
             If e.ProposedValue.ToString.Trim = "" Then
                 e.Row("xx_deshhmt") = ""
             Else
@@ -1134,7 +1134,7 @@ Public Class ArticleWineEditor
         Dim dtrTrovate() As DataRow = Nothing 'array di datarow serve per fare cicli all'interno e verificare se codice e quantita` non sono già presenti come righe
         Try
             If e.ProposedValue.ToString <> e.ProposedValue.ToString.ToUpper Then e.ProposedValue = e.ProposedValue.ToString.ToUpper
-            e.ProposedValue = UCase(CommonUtils.NTSCStr(e.ProposedValue.ToString.Trim))
+            e.ProposedValue = UCase(e.ProposedValue.ToString.Trim)
             If e.ProposedValue.ToString.Trim = "" Then
                 e.Row("xx_deshhvr") = ""
             Else
@@ -1168,7 +1168,7 @@ Public Class ArticleWineEditor
         Dim dtrTrovate() As DataRow = Nothing 'array di datarow serve per fare cicli all'interno e verificare se codice e quantita` non sono già presenti come righe
         Try
             If e.ProposedValue.ToString <> e.ProposedValue.ToString.ToUpper Then e.ProposedValue = e.ProposedValue.ToString.ToUpper
-            e.ProposedValue = UCase(CommonUtils.NTSCStr(e.ProposedValue.ToString.Trim))
+            e.ProposedValue = UCase(e.ProposedValue.ToString.Trim)
             If e.ProposedValue.ToString.Trim = "" Then
                 'Eliminato controllo per la valorizzazione di "xx_deshhpp" che non servirà valorizzare essendo un campo comboText la relativa descrizione verrà aggiunta automaticamente
             Else

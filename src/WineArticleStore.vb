@@ -20,7 +20,7 @@ Public Class WineArticleStore
 
 		Try
 
-			strRetValue = NTSCStr(PDB_GetCampoTabella("MOVMAG", "mm_codart", "mm_hhfltelematico='S' and codditt=" & CStrSQL(strDitta) & " and mm_codart=" & CStrSQL(strCodart)))
+			strRetValue = PDB_GetCampoTabella("MOVMAG", "mm_codart", "mm_hhfltelematico='S' and codditt=" & CStrSQL(strDitta) & " and mm_codart=" & CStrSQL(strCodart))
 
 			' Any answer other than the "0" sentinel counts as a match, including the empty string
 			' returned when the lookup throws.
