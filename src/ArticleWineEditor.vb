@@ -855,7 +855,6 @@ Public Class ArticleWineEditor
                 'Routines standard dell'engine per la gestione delle celle identificate
                 Me.ThrowRemoteEvent(New SOLNONEXEventArgs("GRIAGG", e.Column.Table.TableName & "§" & e.Column.ColumnName))
                 e.Row.EndEdit()
-                e.Row.EndEdit()
                 ' Per-column handlers are found by name: the prefix plus the column name in lower
                 ' case. GetMethod matches case-sensitively and finds only public methods, so a
                 ' handler must be public and spelled in lower case to be called. Overrides in
@@ -913,7 +912,6 @@ Public Class ArticleWineEditor
                 'Routines standard dell'engine per la gestione delle celle identificate
                 Me.ThrowRemoteEvent(New SOLNONEXEventArgs("GRIAGG", e.Column.Table.TableName & "§" & e.Column.ColumnName))
                 e.Row.EndEdit()
-                e.Row.EndEdit()
                 Dim strCod As String = "AfterColUpdateMenzioniTradizionali_" & e.Column.ColumnName.ToLower
                 Dim mInfo As System.Reflection.MethodInfo = Me.GetType().GetMethod(strCod)
                 If Not mInfo Is Nothing Then mInfo.Invoke(Me, New Object() {sender, e})
@@ -961,7 +959,6 @@ Public Class ArticleWineEditor
                 bVarietaHasChanges_P = True
                 'Routines standard dell'engine per la gestione delle celle identificate
                 Me.ThrowRemoteEvent(New SOLNONEXEventArgs("GRIAGG", e.Column.Table.TableName & "§" & e.Column.ColumnName))
-                e.Row.EndEdit()
                 e.Row.EndEdit()
                 Dim strCod As String = "AfterColUpdateVarieta_" & e.Column.ColumnName.ToLower
                 Dim mInfo As System.Reflection.MethodInfo = Me.GetType().GetMethod(strCod)
@@ -1012,7 +1009,6 @@ Public Class ArticleWineEditor
                 bPaesiProvenienzaHasChanges_P = True
                 'Routines standard dell'engine per la gestione delle celle identificate
                 Me.ThrowRemoteEvent(New SOLNONEXEventArgs("GRIAGG", e.Column.Table.TableName & "§" & e.Column.ColumnName))
-                e.Row.EndEdit()
                 e.Row.EndEdit()
                 Dim strCod As String = "AfterColUpdatePaesiProvenienza_" & e.Column.ColumnName.ToLower
                 Dim mInfo As System.Reflection.MethodInfo = Me.GetType().GetMethod(strCod)
