@@ -1,4 +1,4 @@
-''' <summary>Job 2: opening an article shows its wine data and applies the display rules of SetStato1.</summary>
+''' <summary>Opening an article shows its wine data and applies the display rules of SetStato1.</summary>
 Public Class AperturaTests
     Inherits TestSulForm
 

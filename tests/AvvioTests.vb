@@ -1,4 +1,4 @@
-''' <summary>Job 1: the form starts with its 15Gradi tab; the licence check refuses; the DOP/IGP reminder.</summary>
+''' <summary>The form starts with its 15Gradi tab; the licence check refuses; the DOP/IGP reminder.</summary>
 Public Class AvvioTests
 
     Public Sub New()

@@ -1,4 +1,4 @@
-''' <summary>Job 6: duplicating an article copies its wine child tables to the new code.</summary>
+''' <summary>Duplicating an article copies its wine child tables to the new code.</summary>
 Public Class DuplicazioneTests
 
     Public Sub New()

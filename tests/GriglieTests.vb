@@ -1,4 +1,4 @@
-''' <summary>Job 4: the four grids, edited with the toolbar's new, delete and restore items.</summary>
+''' <summary>The four grids, edited with the toolbar's new, delete and restore items.</summary>
 Public Class GriglieTests
     Inherits TestSulForm
 

@@ -1,4 +1,4 @@
-''' <summary>Job 3: a wine field edited in the tab runs the entity's checks, fills descriptions and derived fields.</summary>
+''' <summary>A wine field edited in the tab runs the entity's checks, fills descriptions and derived fields.</summary>
 Public Class ModificaTests
     Inherits TestSulForm
 

@@ -1,4 +1,4 @@
-''' <summary>Job 5: saving and deleting an article: the child tables replaced, the telematic checks, the validation.</summary>
+''' <summary>Saving and deleting an article: the child tables replaced, the telematic checks, the validation.</summary>
 Public Class SalvataggioTests
     Inherits TestSulForm
 
