@@ -147,8 +147,6 @@ Partial Public Class SOLNONEX15ARTI
             edAr_hhnumcertDOP.SOLNONEXSetRichiesto()
             edAr_hhcodpartita.SOLNONEXSetRichiesto()
 
-            Dim d_hhTableTest As New DataTable
-            Dim d_hhTableBool As New DataTable
             Dim d_hhTableGruppoUva As New DataTable
             Dim d_hhTableValorizz As New DataTable
 
